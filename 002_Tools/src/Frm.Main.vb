@@ -1,0 +1,6 @@
+Partial Public Class swffMain
+    Inherits System.Windows.Forms.Form
+
+
+
+End Class
