@@ -242,58 +242,60 @@ namespace EModelView {
     }
     
     /// <summary>
+    /// _IEModelViewAppEvents Interface, the application's events; it declares none.
+    /// </summary>
+    [ComImport()]
+    [InterfaceType(((short)(2)))]
+    [Guid("3C6D2E1B-8A47-4F0E-9D52-7B1A0C4E6F93")]
+    [TypeLibType(((short)(4096)))]
+    public interface _IEModelViewAppEvents {
+    }
+    
+    /// <summary>
     /// _IEModelViewControlEvents_OnComponentMouseOverNotifyEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnComponentMouseOverNotifyEventHandler([MarshalAs(UnmanagedType.BStr)] string ComponentName, int XCoordinate, int YCoordinate);
     
     /// <summary>
     /// _IEModelViewControlEvents_OnComponentSelectionNotifyEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnComponentSelectionNotifyEventHandler([MarshalAs(UnmanagedType.BStr)] string ComponentName, int XCoordinate, int YCoordinate);
     
     /// <summary>
     /// _IEModelViewControlEvents_OnFailedLoadingDocumentEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnFailedLoadingDocumentEventHandler([MarshalAs(UnmanagedType.BStr)] string FileName, int ErrorCode, [MarshalAs(UnmanagedType.BStr)] string ErrorString);
     
     /// <summary>
     /// _IEModelViewControlEvents_OnFailedPrintingDocumentEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnFailedPrintingDocumentEventHandler([MarshalAs(UnmanagedType.BStr)] string PrintJobName);
     
     /// <summary>
     /// _IEModelViewControlEvents_OnFailedSavingDocumentEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnFailedSavingDocumentEventHandler([MarshalAs(UnmanagedType.BStr)] string FileName, int ErrorCode, [MarshalAs(UnmanagedType.BStr)] string ErrorString);
     
     /// <summary>
     /// _IEModelViewControlEvents_OnFinishedLoadingDocumentEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnFinishedLoadingDocumentEventHandler([MarshalAs(UnmanagedType.BStr)] string FileName);
     
     /// <summary>
     /// _IEModelViewControlEvents_OnFinishedPrintingDocumentEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnFinishedPrintingDocumentEventHandler([MarshalAs(UnmanagedType.BStr)] string PrintJobName);
     
     /// <summary>
     /// _IEModelViewControlEvents_OnFinishedSavingDocumentEventHandler Delegate
     /// </summary>
     [ComVisible(false)]
-    [TypeLibType(((short)(16)))]
     public delegate void _IEModelViewControlEvents_OnFinishedSavingDocumentEventHandler();
 }

@@ -648,7 +648,7 @@ Partial Public Class swffMain
         'Déclaration des variables
         Dim dblVolume, dblArea, dblDensity, dblMass As Double
 
-        dblVolume = swfEDrawingView.MassProperty(EModelView.EMVMassProperty.emvMassVolume)
+        dblVolume = swfEDrawingView.MassProperty(EModelView.EMVMassProperty.eMVVolume)
         dblArea = swfEDrawingView.MassProperty(EModelView.EMVMassProperty.emvSurfaceArea)
         dblDensity = swfEDrawingView.MassProperty(EModelView.EMVMassProperty.emvDensity)
         dblMass = swfEDrawingView.MassProperty(EModelView.EMVMassProperty.emvMass)

@@ -9,14 +9,14 @@ Partial Public Class swffProperty
     End Sub
 
     Private Sub swfbCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfbCancel.Click
-        ' An empty name sets Cancel apart from OK; both only hide the form, keeping its fields
-        ' readable.
+        ' An empty name sets Cancel apart from OK; both only end the dialog, keeping its fields
+        ' readable (a dialog result also gives the caller back its window under Mono).
         Me.swftbName.Text = ""
-        Me.Hide()
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
     Private Sub swfbOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfbOK.Click
-        Me.Hide()
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub swffProperty_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
