@@ -8,8 +8,7 @@ Public Class DocumentTests
     Public Sub OpeningAFileFillsTheListsAndShowsItsPlaceInTheFolder()
         Using oDocs As New DocumentFolder
             oDocs.Add("notes.EPRT", <Document/>)
-            Dim oForm As swffMain = OpenMainWindow()
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part)
             Dim inPlace As Integer = Array.IndexOf(ViewableFiles(oDocs.Folder), oDocs.Part) + 1
             Assert.Equal(inPlace & "/3", oForm.swflInfos.Text)
             Assert.Equal({Traduction("msg45"), "Default", "Long"}, Items(oForm.swfcbListConfigurations))
@@ -23,8 +22,7 @@ Public Class DocumentTests
     Public Sub ArrowsWalkTheViewableFilesOfTheFolder()
         Using oDocs As New DocumentFolder
             Dim astFiles As String() = ViewableFiles(oDocs.Folder)
-            Dim oForm As swffMain = OpenMainWindow()
-            AddFileToList(oForm.swfcbAddress, astFiles(0))
+            Dim oForm As swffMain = OpenMainWindow(astFiles(0))
             Assert.False(oForm.swfpbPrevious.Enabled)
             Raise(oForm.swfpbNext, "Click")
             Raise(oForm.swfpbNext, "Click")
@@ -41,8 +39,7 @@ Public Class DocumentTests
     <Fact>
     Public Sub PreviewShowsTheChosenConfigurationsBitmapAndDrawingsListTheirSheets()
         Using oDocs As New DocumentFolder
-            Dim oForm As swffMain = OpenMainWindow()
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part)
             Assert.Equal(New Size(20, 10), oForm.swfpbPreview.Image.Size)
             oForm.swfcbListBitMap.SelectedIndex = 1
             Assert.Null(oForm.swfpbPreview.Image)
@@ -56,9 +53,7 @@ Public Class DocumentTests
     Public Sub AnEDrawingsFileListsTheControlsConfigurationsOnceLoaded()
         Using oDocs As New DocumentFolder
             Dim stEPRT As String = oDocs.Add("bracket.EPRT", XElement.Load(oDocs.Part))
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 1
-            AddFileToList(oForm.swfcbAddress, stEPRT)
+            Dim oForm As swffMain = OpenMainWindow(stEPRT, 1)
             Assert.Equal(stEPRT, oForm.swfEDrawingView.FileName)
             Assert.Equal({"Default", "Long"}, Items(oForm.swfcbListEDrawing))
             oForm.Close()

@@ -55,15 +55,20 @@ Public Module Fixtures
     ''' <summary>The name that the program's settings are kept under (Application.ProductName there).</summary>
     Public ReadOnly stAppName As String = GetType(swffMain).Assembly.GetCustomAttribute(Of AssemblyProductAttribute)().Product
 
-    ''' <summary>The main window, shown as main shows it, with the Pictures beside the tests.</summary>
-    Public Function OpenMainWindow() As swffMain
+    ''' <summary>
+    ''' The main window, shown as main shows it with the Pictures beside the tests, on the tab inTab,
+    ''' with stPath opened as an entry of the recent list opens it.
+    ''' </summary>
+    Public Function OpenMainWindow(Optional ByVal stPath As String = Nothing, Optional ByVal inTab As Integer = -1) As swffMain
         ' A dialog that an earlier test awaited in vain is not this test's.
         oWaitingTimers.ForEach(Sub(oTimer) oTimer.Stop())
         oWaitingTimers.Clear()
         stFolderPictures = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Pictures")
         Dim oForm As New swffMain
         oForm.Show()
+        If inTab >= 0 Then oForm.swftcTabs.SelectedIndex = inTab
         Application.DoEvents()
+        If Not stPath Is Nothing Then AddFileToList(oForm.swfcbAddress, stPath)
         Return oForm
     End Function
 

@@ -19,8 +19,7 @@ Public Class PropertiesTests
     <Fact>
     Public Sub TheListShowsTheDocumentsOrTheChosenConfigurationsProperties()
         Using oDocs As New DocumentFolder
-            Dim oForm As swffMain = OpenMainWindow()
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part)
             Assert.Equal({"Description|Text|Bracket|Bracket"}, Rows(oForm.swflvProperties))
             oForm.swfcbListConfigurations.SelectedIndex = 1
             Assert.Equal({"PartNo|Nombre|12|12"}, Rows(oForm.swflvProperties))
@@ -32,10 +31,7 @@ Public Class PropertiesTests
     Public Sub AddModifyAndDeleteAreWrittenToTheFile()
         Using oDocs As New DocumentFolder
             stLangue = "EN"
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 2
-            Application.DoEvents()
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 2)
             Answer("Rev", 2, "3", "OK")
             oForm.swfbPropertyAdd.PerformClick()
             Assert.Equal({"Description|Text|Bracket|Bracket", "Rev|Nombre|3|3"}, SavedRows(oDocs.Part, Traduction("msg45")))
@@ -66,10 +62,7 @@ Public Class PropertiesTests
     Public Sub CancelAndNoWriteNothing()
         Using oDocs As New DocumentFolder
             Dim stBefore As String = File.ReadAllText(oDocs.Part)
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 2
-            Application.DoEvents()
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 2)
             Answer("Rev", 0, "3", Traduction("swffProperty.swfbCancel.Text"))
             oForm.swfbPropertyAdd.PerformClick()
             oForm.swflvProperties.Items(0).Selected = True
@@ -83,10 +76,7 @@ Public Class PropertiesTests
     <Fact>
     Public Sub CopyAndPasteCarryPropertiesToAConfiguration()
         Using oDocs As New DocumentFolder
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 2
-            Application.DoEvents()
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 2)
             Raise(oForm.swflvProperties, "KeyDown", New KeyEventArgs(Keys.A Or Keys.Control))
             Raise(oForm.swflvProperties, "KeyDown", New KeyEventArgs(Keys.C Or Keys.Control))
             oForm.swfcbListConfigurations.SelectedIndex = 2

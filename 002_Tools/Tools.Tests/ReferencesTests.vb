@@ -3,9 +3,7 @@ Public Class ReferencesTests
     <Fact>
     Public Sub ExternalReferencesShowTheirStateAndOpenOnDoubleClick()
         Using oDocs As New DocumentFolder
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 3
-            AddFileToList(oForm.swfcbAddress, oDocs.Assembly)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Assembly, 3)
             Dim stPart As String = Traduction("msg32")
             Assert.Equal({stPart & "|" & oDocs.Part & "|" & Traduction("msg36"),
                           stPart & "|" & Path.Combine(oDocs.Folder, "bolt.SLDPRT") & "|" & Traduction("msg38")}, Rows(oForm.swflvReferences))
@@ -21,9 +19,7 @@ Public Class ReferencesTests
     Public Sub AnalyseListsTheDocumentsOfTheFolderAndItsSubfoldersThatUseTheFile()
         Using oDocs As New DocumentFolder
             Dim stHolder As String = oDocs.Add(Path.Combine("sub", "holder.SLDDRW"), <Document><Reference Path="../bracket.SLDPRT"/></Document>)
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 3
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 3)
             oForm.swfbShearch.PerformClick()
             Assert.Equal({Traduction("msg33") & "|" & oDocs.Assembly & "|" & Traduction("msg35"),
                           Traduction("msg34") & "|" & stHolder & "|" & Traduction("msg35")}, Rows(oForm.swflvWhereUsed).OrderBy(Function(s) s).ToArray())
@@ -60,9 +56,7 @@ Public Class ReferencesTests
             DefineInfoSW(oList, oDocs.Drawing)
             Assert.Equal({"Version|0", Traduction("msg27") & "|2", Traduction("msg28") & "|True", Traduction("msg29") & "|0"}, Rows(oList))
 
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 4
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 4)
             Assert.Equal(Traduction("msg15") & "|bracket.SLDPRT", Rows(oForm.swflvInfoSW)(2))
             oForm.swftvInfosSW.SelectedNode = oForm.swftvInfosSW.Nodes(2)
             Assert.Equal({Traduction("msg04") & "|Ann", Traduction("msg12") & "|Bracket"}, Rows(oForm.swflvInfoSW).Where(Function(s) Not s.EndsWith("|")).Where(Function(s) Not s.Contains(oDocs.Folder)).ToArray())

@@ -39,9 +39,7 @@ Public Class StartTests
     <Fact>
     Public Sub ClosingClosesTheDocumentAndKeepsPlaceRecentFilesAndTab()
         Using oDocs As New DocumentFolder
-            Dim oForm As swffMain = OpenMainWindow()
-            oForm.swftcTabs.SelectedIndex = 1
-            AddFileToList(oForm.swfcbAddress, oDocs.Part)
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 1)
             Dim oView As AxEModelView.AxEModelViewControl = oForm.swfEDrawingView
             Assert.Equal(oDocs.Part, oView.FileName)
             oForm.SetBounds(40, 30, 700, 620)

@@ -16,7 +16,7 @@ Public Class WindowTests
                 File.Delete(stAddress)
                 Raise(oForm.swfpbLogoRalreTiaPlace, "Click")
                 Dim dtEnd As Date = Now.AddSeconds(10)
-                While Not File.Exists(stAddress) OrElse File.ReadAllText(stAddress) = "" And Now < dtEnd
+                While (Not File.Exists(stAddress) OrElse File.ReadAllText(stAddress) = "") AndAlso Now < dtEnd
                     Threading.Thread.Sleep(50)
                 End While
                 Assert.Equal(If(stLanguage = "FR", "http://fr.exchange-one.example", "http://www.exchange-one.example"), File.ReadAllText(stAddress).Trim())

@@ -72,13 +72,13 @@ namespace SwDocumentMgr
         }
     }
 
-    public class SwDMDocument8
+    public class SwDMDocument8 : PropertyOwner
     {
         private readonly string path;
         private readonly XDocument xml;
         private readonly bool readOnly;
 
-        internal SwDMDocument8(string path, XDocument xml, bool readOnly)
+        internal SwDMDocument8(string path, XDocument xml, bool readOnly) : base(xml.Root)
         {
             this.path = path;
             this.xml = xml;
@@ -101,10 +101,10 @@ namespace SwDocumentMgr
         public bool ToolboxPart { get { return Flag("ToolboxPart"); } }
         public SwDMConfigurationMgr ConfigurationManager { get { return new SwDMConfigurationMgr(xml.Root, Path.GetDirectoryName(path)); } }
 
-        public int GetVersion() { return Properties.Number(xml.Root, "Version"); }
+        public int GetVersion() { return PropertyOwner.Number(xml.Root, "Version"); }
         public bool IsSmartComponentDocument() { return Flag("SmartComponent"); }
         public bool IsDetachedDrawing() { return Flag("Detached"); }
-        public int GetHyperLinksCount() { return Properties.Number(xml.Root, "HyperLinks"); }
+        public int GetHyperLinksCount() { return PropertyOwner.Number(xml.Root, "HyperLinks"); }
         public int GetSheetCount() { return xml.Root.Elements("Sheet").Count(); }
 
         /// <summary>The sheets' names, or null for a document without sheets.</summary>
@@ -113,12 +113,6 @@ namespace SwDocumentMgr
             string[] names = xml.Root.Elements("Sheet").Select(s => (string)s.Attribute("Name") ?? "").ToArray();
             return names.Length == 0 ? null : names;
         }
-
-        public void GetAllCustomPropertyNamesAndValues(out object names, out object types, out object values, out object resolved) { Properties.GetAll(xml.Root, out names, out types, out values, out resolved); }
-        public string GetCustomProperty(string name, out SwDmCustomInfoType type) { return Properties.Get(xml.Root, name, out type); }
-        public bool AddCustomProperty(string name, SwDmCustomInfoType type, string value) { return Properties.Add(xml.Root, name, type, value); }
-        public bool SetCustomProperty(string name, string value) { return Properties.Set(xml.Root, name, value); }
-        public bool DeleteCustomProperty(string name) { return Properties.Delete(xml.Root, name); }
 
         /// <summary>Writes the document back to its file; refused when it was opened read-only.</summary>
         public bool Save()
@@ -203,24 +197,18 @@ namespace SwDocumentMgr
         }
     }
 
-    public class SwDMConfiguration5
+    public class SwDMConfiguration5 : PropertyOwner
     {
         private readonly XElement configuration;
         private readonly string folder;
 
-        internal SwDMConfiguration5(XElement configuration, string folder)
+        internal SwDMConfiguration5(XElement configuration, string folder) : base(configuration)
         {
             this.configuration = configuration;
             this.folder = folder;
         }
 
-        public void GetAllCustomPropertyNamesAndValues(out object names, out object types, out object values, out object resolved) { Properties.GetAll(configuration, out names, out types, out values, out resolved); }
-        public string GetCustomProperty(string name, out SwDmCustomInfoType type) { return Properties.Get(configuration, name, out type); }
-        public bool AddCustomProperty(string name, SwDmCustomInfoType type, string value) { return Properties.Add(configuration, name, type, value); }
-        public bool SetCustomProperty(string name, string value) { return Properties.Set(configuration, name, value); }
-        public bool DeleteCustomProperty(string name) { return Properties.Delete(configuration, name); }
-
-        public int GetBodiesCount() { return Properties.Number(configuration, "Bodies"); }
+        public int GetBodiesCount() { return PropertyOwner.Number(configuration, "Bodies"); }
 
         /// <summary>
         /// Index 3 the volume (m3), 4 the area (m2), 5 the mass (kg); no centre of mass is kept, so
@@ -307,16 +295,22 @@ namespace SwDocumentMgr
     /// Type (Text, Date, Number or YesOrNo; Text when left out) and a Value, which is also the
     /// evaluated value.
     /// </summary>
-    internal static class Properties
+    public abstract class PropertyOwner
     {
         private const string TypePrefix = "swDmCustomInfo";
+        private readonly XElement owner;
+
+        internal PropertyOwner(XElement owner)
+        {
+            this.owner = owner;
+        }
 
         internal static int Number(XElement element, string name)
         {
             return int.Parse((string)element.Attribute(name) ?? "0", CultureInfo.InvariantCulture);
         }
 
-        private static XElement Find(XElement owner, string name)
+        private XElement Find(string name)
         {
             return owner.Elements("Property").FirstOrDefault(p => string.Equals((string)p.Attribute("Name"), name, StringComparison.OrdinalIgnoreCase));
         }
@@ -329,7 +323,7 @@ namespace SwDocumentMgr
 
         private static string ValueOf(XElement property) { return (string)property.Attribute("Value") ?? ""; }
 
-        internal static void GetAll(XElement owner, out object names, out object types, out object values, out object resolved)
+        public void GetAllCustomPropertyNamesAndValues(out object names, out object types, out object values, out object resolved)
         {
             XElement[] properties = owner.Elements("Property").ToArray();
             names = properties.Select(p => (string)p.Attribute("Name") ?? "").ToArray();
@@ -338,32 +332,32 @@ namespace SwDocumentMgr
             resolved = properties.Select(ValueOf).ToArray();
         }
 
-        internal static string Get(XElement owner, string name, out SwDmCustomInfoType type)
+        public string GetCustomProperty(string name, out SwDmCustomInfoType type)
         {
-            XElement property = Find(owner, name);
+            XElement property = Find(name);
             type = property == null ? SwDmCustomInfoType.swDmCustomInfoUnknown : TypeOf(property);
             return property == null ? null : ValueOf(property);
         }
 
-        internal static bool Add(XElement owner, string name, SwDmCustomInfoType type, string value)
+        public bool AddCustomProperty(string name, SwDmCustomInfoType type, string value)
         {
-            if (string.IsNullOrEmpty(name) || Find(owner, name) != null) return false;
+            if (string.IsNullOrEmpty(name) || Find(name) != null) return false;
             owner.Add(new XElement("Property", new XAttribute("Name", name),
                 new XAttribute("Type", type.ToString().Substring(TypePrefix.Length)), new XAttribute("Value", value ?? "")));
             return true;
         }
 
-        internal static bool Set(XElement owner, string name, string value)
+        public bool SetCustomProperty(string name, string value)
         {
-            XElement property = Find(owner, name);
+            XElement property = Find(name);
             if (property == null) return false;
             property.SetAttributeValue("Value", value ?? "");
             return true;
         }
 
-        internal static bool Delete(XElement owner, string name)
+        public bool DeleteCustomProperty(string name)
         {
-            XElement property = Find(owner, name);
+            XElement property = Find(name);
             if (property == null) return false;
             property.Remove();
             return true;
