@@ -26,11 +26,7 @@ Module mdlStandard
             SaveSetting(stAppName, oForm.Name, "Width", CStr(oForm.Width))
             SaveSetting(stAppName, oForm.Name, "Height", CStr(oForm.Height))
         End If
-        If oForm.WindowState = FormWindowState.Minimized Then
-            SaveSetting(stAppName, oForm.Name, "WindowState", CStr(CInt(FormWindowState.Normal)))
-        Else
-            SaveSetting(stAppName, oForm.Name, "WindowState", CStr(CInt(oForm.WindowState)))
-        End If
+        SaveSetting(stAppName, oForm.Name, "WindowState", CStr(CInt(IIf(oForm.WindowState = FormWindowState.Minimized, FormWindowState.Normal, oForm.WindowState))))
     End Sub
 
     ''' <summary>
