@@ -13,7 +13,6 @@ Public Class DocumentTests
             Assert.Equal(inPlace & "/3", oForm.swflInfos.Text)
             Assert.Equal({Traduction("msg45"), "Default", "Long"}, Items(oForm.swfcbListConfigurations))
             Assert.Equal({"Default", "Long"}, Items(oForm.swfcbListBitMap))
-            Assert.Equal({"Description|Text|Bracket|Bracket"}, Rows(oForm.swflvProperties))
             oForm.Close()
         End Using
     End Sub

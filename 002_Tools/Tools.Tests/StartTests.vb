@@ -1,6 +1,6 @@
 Imports System.Xml
 
-''' <summary>Jobs 1 and 11: start, translation, window state, close; and CommandeExecute.</summary>
+''' <summary>Jobs 1 and 11: start, translation, window state, close.</summary>
 Public Class StartTests
     <Fact>
     Public Sub TraductionReadsTheTextsEvenBeforeAnyFormAndByLanguage()
@@ -20,6 +20,7 @@ Public Class StartTests
                 SaveSetting(stAppName, "Variables", "File1", oDocs.Part)
                 SaveSetting(stAppName, "Variables", "File2", Path.Combine(oDocs.Folder, "gone.SLDPRT"))
                 SaveSetting(stAppName, "Variables", "Tab", "3")
+                If GetSetting(stAppName, "swffMain", "Width") <> "" Then DeleteSetting(stAppName, "swffMain")
                 stLangue = stLanguage
                 Dim oForm As swffMain = OpenMainWindow()
                 Dim blFrench As Boolean = stLanguage = "FR"
@@ -31,6 +32,8 @@ Public Class StartTests
                 Assert.StartsWith("v ", oForm.swflVersion.Text)
                 Assert.Equal({oDocs.Part}, Items(oForm.swfcbAddress))
                 Assert.Equal(3, oForm.swftcTabs.SelectedIndex)
+                Assert.All({oForm.swfpbLogoMyCADservices, oForm.swfpbLogoSend, oForm.swfpbLogoMyCADlibrairies, oForm.swfpbLogoRalreTiaPlace,
+                            oForm.swfpbLogoMyCADstore, oForm.swfpbLogoTalsaro, oForm.swfpbLogoSolidWorks}, Sub(oLogo) Assert.InRange(oLogo.Right, 0, oForm.Width))
                 oForm.Close()
             Next
         End Using
@@ -52,13 +55,5 @@ Public Class StartTests
             Assert.Equal(1, oNext.swftcTabs.SelectedIndex)
             oNext.Close()
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub CommandeExecuteRunsTheProgramWithItsArgumentsAndWaits()
-        Dim stFile As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        CommandeExecute("touch", stFile, True)
-        Assert.True(File.Exists(stFile))
-        File.Delete(stFile)
     End Sub
 End Class

@@ -21,9 +21,10 @@ Public Class WindowTests
                 End While
                 Assert.Equal(If(stLanguage = "FR", "http://fr.exchange-one.example", "http://www.exchange-one.example"), File.ReadAllText(stAddress).Trim())
             Next
-            Dim oImage As Image = oForm.swfpbLogoRalreTiaPlace.Image
             Raise(oForm.swfpbLogoRalreTiaPlace, "MouseHover")
-            Assert.NotSame(oImage, oForm.swfpbLogoRalreTiaPlace.Image)
+            Assert.Equal(Imaging.ImageFormat.Bmp, oForm.swfpbLogoRalreTiaPlace.Image.RawFormat)
+            Raise(oForm.swfpbLogoRalreTiaPlace, "MouseLeave")
+            Assert.Equal(Imaging.ImageFormat.Gif, oForm.swfpbLogoRalreTiaPlace.Image.RawFormat)
             oForm.Close()
         Finally
             Environment.SetEnvironmentVariable("PATH", stPath)

@@ -23,15 +23,11 @@ Module mdlTraduction
     End Function
 
     ''' <summary>
-    ''' Gives oControl, or when it is Nothing the form's title and all its controls, tab pages,
-    ''' column headers and menu items, the texts of the keys form.name.Text and form.name.ToolTip.
+    ''' Gives the form's title and all its controls, tab pages, column headers and menu items the
+    ''' texts of the keys form.name.Text and form.name.ToolTip.
     ''' A name without a key keeps its designer text.
     ''' </summary>
     Public Sub TraductionsForm(ByVal oForm As Form, ByVal oControl As Control, ByVal oToolTip As ToolTip)
-        If Not oControl Is Nothing Then
-            TraduitObjet(oForm.Name & "." & oControl.Name, oControl, oToolTip)
-            Exit Sub
-        End If
         Dim stText As String = Traduction(oForm.Name & ".Text")
         If Not stText Is Nothing Then oForm.Text = stText
         ' The designer's fields carry the names, which column headers and menu items don't hold.

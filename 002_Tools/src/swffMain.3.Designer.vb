@@ -255,7 +255,7 @@ Partial Public Class swffMain
         Me.swflInfos.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.swflInfos.Location = New System.Drawing.Point(566, 40)
         Me.swflInfos.Name = "swflInfos"
-        Me.swflInfos.Size = New System.Drawing.Size(64, 8)
+        Me.swflInfos.Size = New System.Drawing.Size(64, 13)
         Me.swflInfos.TabIndex = 14
         Me.swflInfos.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '

@@ -55,6 +55,8 @@ Partial Public Class swffMain
 
             'Récupère les angles et positions de la fenêtre précédente
             GetFormState(Me)
+            ' The logos were spread while InitializeComponent had set no MinimumSize yet.
+            swffMain_Resize(Me, EventArgs.Empty)
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
