@@ -74,6 +74,23 @@ Public Class PropertiesTests
     End Sub
 
     <Fact>
+    Public Sub PasteModifyAndDeleteLeaveADocumentThatNoLongerOpens()
+        Using oDocs As New DocumentFolder
+            Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 2)
+            Raise(oForm.swflvProperties, "KeyDown", New KeyEventArgs(Keys.A Or Keys.Control))
+            Raise(oForm.swflvProperties, "KeyDown", New KeyEventArgs(Keys.C Or Keys.Control))
+            File.WriteAllText(oDocs.Part, "not a document")
+            Raise(oForm.swflvProperties, "KeyDown", New KeyEventArgs(Keys.V Or Keys.Control))
+            Answer("", 0, "4", "OK")
+            oForm.swfbPropertyModify.PerformClick()
+            WhenDialogOpens(Sub(oBox) Press(oBox, "Yes"))
+            oForm.swfbPropertySuppress.PerformClick()
+            Assert.Equal("not a document", File.ReadAllText(oDocs.Part))
+            oForm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CopyAndPasteCarryPropertiesToAConfiguration()
         Using oDocs As New DocumentFolder
             Dim oForm As swffMain = OpenMainWindow(oDocs.Part, 2)

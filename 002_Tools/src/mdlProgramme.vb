@@ -92,16 +92,16 @@ Module mdlProgramme
             End If
         End If
         If Not astNames Is Nothing Then
-            ' astValues and avarResolved are read with the same index i, so all arrays must follow
+            ' avarTypes and avarResolved are read with the same index i, so all arrays must follow
             ' the order of astNames.
             For Each st As String In astNames
                 olvi = olvProperties.Items.Add(st)
-                olvi.SubItems.Add(GetCustomTypeToString(astValues(i)))
+                olvi.SubItems.Add(GetCustomTypeToString(avarTypes(i)))
                 ' oConfig stays Nothing for the msg45 entry or an empty name, which selects the
                 ' document-level value.
                 If oConfig Is Nothing Then
-                    olvi.SubItems.Add(oSwDoc.GetCustomProperty(st, astValues(i)))
-                Else : olvi.SubItems.Add(oConfig.GetCustomProperty(st, astValues(i)))
+                    olvi.SubItems.Add(oSwDoc.GetCustomProperty(st, avarTypes(i)))
+                Else : olvi.SubItems.Add(oConfig.GetCustomProperty(st, avarTypes(i)))
                 End If
                 olvi.SubItems.Add(avarResolved(i))
                 i += 1
@@ -241,6 +241,7 @@ Module mdlProgramme
         Select Case System.IO.Path.GetExtension(stPath).ToUpper
             Case ".DXF", ".DWG", ".SLDLFP", ".PRTDOT", ".ASMDOT", ".DRWDOT"
                 MsgBox(Traduction("msg30"), MsgBoxStyle.Exclamation)
+                If Not oSwDoc Is Nothing Then oSwDoc.CloseDoc()
                 Exit Function
         End Select
         olvWhereUsed.Items.Clear()
@@ -255,7 +256,7 @@ Module mdlProgramme
                 oSwSearch.ClearAllSearchPaths()
                 oSwSearch.AddSearchPath(stPathFolder)
                 Dim astResult() As String = oSwDoc.WhereUsed(oSwSearch)
-                If astResult Is Nothing Then Exit Function
+                If astResult Is Nothing Then oSwDoc.CloseDoc() : Exit Function
                 For Each st As String In astResult
                     Select Case GetDocumentTypeByName(st)
                         Case SwDmDocumentType.swDmDocumentPart : stData = Traduction("msg32")
@@ -307,6 +308,7 @@ Module mdlProgramme
                 indice += 1
             Next st
         End If
+        oSwDoc.CloseDoc()
     End Function
 
     ' Aperçu    ----------------------------------------------------------------------------------------
@@ -462,6 +464,7 @@ Module mdlProgramme
             oPictureBox.Image = oPreview
         Else : oPictureBox.Image = Nothing
         End If
+        oSwDoc.CloseDoc()
     End Function
     ''' <summary>
     ''' Image.FromHbitmap copies the GDI bitmap, so the returned Image does not depend on the

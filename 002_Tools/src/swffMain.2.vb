@@ -426,13 +426,14 @@ Partial Public Class swffMain
         Dim iData As IDataObject = Clipboard.GetDataObject
         Dim iSwConfig As SwDocumentMgr.SwDMConfiguration5 = Nothing
         Dim iSwDoc As SwDocumentMgr.SwDMDocument8 = GetDocument(stPath, False)
+        If iSwDoc Is Nothing Then Exit Sub
 
         Dim stPropertyName As String = ""
         Dim stPropertyType As String = ""
 
 
         '~~> On verifie que le presse papier contient un texte
-        If Not iData.GetDataPresent("System.String", True) Then Exit Sub
+        If Not iData.GetDataPresent("System.String", True) Then iSwDoc.CloseDoc() : Exit Sub
         Dim stClipBoard As String = iData.GetData("System.String", True)
 
         ' The trailing CRLF written by the copy leaves an empty last element, so not every line
@@ -442,7 +443,7 @@ Partial Public Class swffMain
         '~~> On verifie si c'est une configuration
         If Not swfcbListConfigurations.Text = Traduction("msg45") Then
             iSwConfig = iSwDoc.ConfigurationManager.GetConfigurationByName(swfcbListConfigurations.Text)
-            If iSwConfig Is Nothing Then Exit Sub
+            If iSwConfig Is Nothing Then iSwDoc.CloseDoc() : Exit Sub
         End If
 
         Dim stPropertyDisplay As String
@@ -451,19 +452,19 @@ Partial Public Class swffMain
 
         For Each stLigne As String In st
 
-            ' Only lines with at least three tab-separated fields are parsed.
+            ' Only lines with at least three tab-separated fields are parsed and added.
             If Split(stLigne, Chr(9)).Length > 2 Then
 
                 stPropertyName = Split(stLigne, Chr(9))(0)
                 stPropertyDisplay = Split(stLigne, Chr(9))(1)
                 stPropertyType = Split(stLigne, Chr(9))(2)
 
-            End If
+                If Not iSwConfig Is Nothing Then
+                    bStatut = iSwConfig.AddCustomProperty(stPropertyName, SwDocumentMgr.SwDmCustomInfoType.swDmCustomInfoText, stPropertyType)
+                Else
+                    bStatut = iSwDoc.AddCustomProperty(stPropertyName, SwDocumentMgr.SwDmCustomInfoType.swDmCustomInfoText, stPropertyType)
+                End If
 
-            If Not iSwConfig Is Nothing Then
-                bStatut = iSwConfig.AddCustomProperty(stPropertyName, SwDocumentMgr.SwDmCustomInfoType.swDmCustomInfoText, stPropertyType)
-            Else
-                bStatut = iSwDoc.AddCustomProperty(stPropertyName, SwDocumentMgr.SwDmCustomInfoType.swDmCustomInfoText, stPropertyType)
             End If
 
         Next

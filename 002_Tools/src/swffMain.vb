@@ -501,6 +501,7 @@ Partial Public Class swffMain
         If strReponse = MsgBoxResult.No Then Exit Sub
 
         swDMDocument = GetDocument(strTextPath, False)
+        If swDMDocument Is Nothing Then Exit Sub
 
         If swfcbListConfigurations.Text = Traduction("msg45") Then
             For Each swfListItem In swflvProperties.SelectedItems
@@ -562,6 +563,7 @@ Partial Public Class swffMain
         If swfProperty.swftbName.Text = "" Then Exit Sub
 
         swDMDocument = GetDocument(strTextPath, False)
+        If swDMDocument Is Nothing Then Exit Sub
         If swfcbListConfigurations.Text = Traduction("msg45") Then
             swDMDocument.SetCustomProperty(strPropertyName, swfProperty.swftbValue.Text)
         Else

@@ -35,6 +35,7 @@ Partial Public Class swffProperty
                 End If
                 swftbName.Items.Add(stLine)
             Loop
+            inPath.Close()
         End If
         swftbName.Select()
     End Sub

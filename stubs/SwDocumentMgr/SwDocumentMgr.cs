@@ -323,12 +323,12 @@ namespace SwDocumentMgr
 
         private static string ValueOf(XElement property) { return (string)property.Attribute("Value") ?? ""; }
 
-        public void GetAllCustomPropertyNamesAndValues(out object names, out object types, out object values, out object resolved)
+        public void GetAllCustomPropertyNamesAndValues(out object names, out object values, out object types, out object resolved)
         {
             XElement[] properties = owner.Elements("Property").ToArray();
             names = properties.Select(p => (string)p.Attribute("Name") ?? "").ToArray();
-            types = properties.Select(TypeOf).ToArray();
             values = properties.Select(ValueOf).ToArray();
+            types = properties.Select(TypeOf).ToArray();
             resolved = properties.Select(ValueOf).ToArray();
         }
 
