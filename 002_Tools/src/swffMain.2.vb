@@ -174,11 +174,11 @@ Partial Public Class swffMain
 #End Region
 
 #Region "Clique sur le logo RalreTiaPlace"
-    Private Sub swfpbLogoRalreTiaPlace_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfpbLogoRalreTiaPlace.MouseHover, swfpbLogoMyCADPlace.MouseHover
+    Private Sub swfpbLogoRalreTiaPlace_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfpbLogoRalreTiaPlace.MouseHover
         swfpbLogoRalreTiaPlace.Image = Image.FromFile(Path.Combine(stFolderPictures, "ralretiaPlace.fr.bmp"))
     End Sub
 
-    Private Sub swfpbLogoRalreTiaPlace_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfpbLogoRalreTiaPlace.MouseLeave, swfpbLogoMyCADPlace.MouseLeave
+    Private Sub swfpbLogoRalreTiaPlace_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfpbLogoRalreTiaPlace.MouseLeave
         swfpbLogoRalreTiaPlace.Image = Image.FromFile(Path.Combine(stFolderPictures, "ralretiaPlace_fr 2.gif"))
     End Sub
 #End Region
@@ -234,7 +234,7 @@ Partial Public Class swffMain
 #End Region
 
 #Region "Clique sur le logo RalreTiaPlace"
-    Private Sub swfpbLogoRalreTiaPlace_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfpbLogoRalreTiaPlace.Click, swfpbLogoMyCADPlace.Click
+    Private Sub swfpbLogoRalreTiaPlace_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfpbLogoRalreTiaPlace.Click
         If stLangue.ToUpper = "FR" Then
             CommandeExecute("IEXPLORE", "http://fr.exchange-one.example", False)
         Else

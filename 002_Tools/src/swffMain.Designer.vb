@@ -80,7 +80,7 @@ Partial Class swffMain
     Friend WithEvents swfpbLeft As System.Windows.Forms.PictureBox
     Friend WithEvents swfpbDownRight As System.Windows.Forms.PictureBox
     Friend WithEvents swfpbLogoMyCADlibrairies As System.Windows.Forms.PictureBox
-    Friend WithEvents swfpbLogoMyCADPlace As System.Windows.Forms.PictureBox
+    Friend WithEvents swfpbLogoRalreTiaPlace As System.Windows.Forms.PictureBox
     Friend WithEvents swfpbLogoMyCADstore As System.Windows.Forms.PictureBox
     Friend WithEvents swfpbLogoTalsaro As System.Windows.Forms.PictureBox
     Friend WithEvents swfpbLogoSolidWorks As System.Windows.Forms.PictureBox

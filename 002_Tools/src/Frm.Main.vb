@@ -1,6 +1,0 @@
-Partial Public Class swffMain
-    Inherits System.Windows.Forms.Form
-
-
-
-End Class

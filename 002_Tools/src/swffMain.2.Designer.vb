@@ -1,5 +1,0 @@
-Partial Class swffMain
-    Inherits System.Windows.Forms.Form
-
-    Friend WithEvents swfpbLogoRalreTiaPlace As System.Windows.Forms.PictureBox
-End Class
