@@ -6,7 +6,7 @@ namespace EModelView {
     /// IEModelViewControl Interface
     /// </summary>
     [ComImport()]
-    [TypeLibType(((short)(4160)))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
     [Guid("7EDD877A-EF22-4051-BF0A-5D04A8580088")]
     public interface IEModelViewControl {
         /// <summary>
@@ -36,10 +36,10 @@ namespace EModelView {
         void Save([In()] [MarshalAs(UnmanagedType.BStr)] string SaveName, [In()] bool SaveAs, [In()] [MarshalAs(UnmanagedType.BStr)] string CommandString);
         
         /// <summary>
-        /// TypeLibFunc flag 64 marks this member hidden in the type library, so browsers and
+        /// TypeLibFunc's FHidden flag marks this member hidden in the type library, so browsers and
         /// IntelliSense may omit it even though it stays callable.
         /// </summary>
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(19)]
         void Print([In()] bool ShowDialogue, [In()] [MarshalAs(UnmanagedType.BStr)] string ParametersString);
         
@@ -168,7 +168,7 @@ namespace EModelView {
         /// whose units are set by the control, not by this declaration.
         /// </summary>
         [DispId(50)]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void SetPageSetupOptions([In()] EMVPrintOrientation orientation, [In()] int paperSize, [In()] int paperLength, [In()] int paperWidth, [In()] int copies, [In()] int source, [In()] [MarshalAs(UnmanagedType.BStr)] string printer, [In()] int topMargin, [In()] int bottomMargin, [In()] int leftMargin, [In()] int rightMargin);
         
         [DispId(51)]
@@ -190,14 +190,14 @@ namespace EModelView {
     /// _IEModelViewControlEvents Interface
     /// </summary>
     [ComImport()]
-    [InterfaceType(((short)(2)))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [Guid("6C0CF95E-51C8-4DD6-A60A-1CA7AB39B48B")]
-    [TypeLibType(((short)(4096)))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _IEModelViewControlEvents {
         
         /// <summary>
         /// PreserveSig keeps these sink methods from being rewritten into HRESULT-returning form;
-        /// the control calls them as dispatch events, and the InterfaceType value 2 on this
+        /// the control calls them as dispatch events, and InterfaceIsIDispatch on this
         /// interface makes it dispinterface-only.
         /// </summary>
         [DispId(1)]
@@ -245,9 +245,9 @@ namespace EModelView {
     /// _IEModelViewAppEvents Interface, the application's events; it declares none.
     /// </summary>
     [ComImport()]
-    [InterfaceType(((short)(2)))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [Guid("3C6D2E1B-8A47-4F0E-9D52-7B1A0C4E6F93")]
-    [TypeLibType(((short)(4096)))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _IEModelViewAppEvents {
     }
     

@@ -412,7 +412,7 @@ Partial Public Class swffMain
             stPropertyType = lvi.SubItems(2).Text
             ' Each property becomes one line: name, tab, displayed value, tab, type, then CRLF.
             ' The paste handler splits on exactly these separators.
-            stLigne &= stPropertyName & Chr(9) & stPropertyDisplay & Chr(9) & stPropertyType & Chr(13) & Chr(10)
+            stLigne &= stPropertyName & vbTab & stPropertyDisplay & vbTab & stPropertyType & vbCrLf
         Next
         Clipboard.SetDataObject(stLigne)
 
@@ -438,7 +438,7 @@ Partial Public Class swffMain
 
         ' The trailing CRLF written by the copy leaves an empty last element, so not every line
         ' has three fields.
-        Dim st() As String = Split(stClipBoard, Chr(13) & Chr(10))
+        Dim st() As String = Split(stClipBoard, vbCrLf)
 
         '~~> On verifie si c'est une configuration
         If Not swfcbListConfigurations.Text = Traduction("msg45") Then
@@ -453,11 +453,11 @@ Partial Public Class swffMain
         For Each stLigne As String In st
 
             ' Only lines with at least three tab-separated fields are parsed and added.
-            If Split(stLigne, Chr(9)).Length > 2 Then
+            If Split(stLigne, vbTab).Length > 2 Then
 
-                stPropertyName = Split(stLigne, Chr(9))(0)
-                stPropertyDisplay = Split(stLigne, Chr(9))(1)
-                stPropertyType = Split(stLigne, Chr(9))(2)
+                stPropertyName = Split(stLigne, vbTab)(0)
+                stPropertyDisplay = Split(stLigne, vbTab)(1)
+                stPropertyType = Split(stLigne, vbTab)(2)
 
                 If Not iSwConfig Is Nothing Then
                     bStatut = iSwConfig.AddCustomProperty(stPropertyName, SwDocumentMgr.SwDmCustomInfoType.swDmCustomInfoText, stPropertyType)

@@ -645,7 +645,7 @@ Partial Public Class swffMain
     End Sub
 
     Private Sub swfpbEDWPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfpbEDWPrint.Click
-        swfEDrawingView.Print2(True, "", False, False, True, CType(1, EModelView.EMVPrintType))
+        swfEDrawingView.Print2(True, "", False, False, True, EModelView.EMVPrintType.eScaleToFit)
     End Sub
 
     Private Sub swfpbEDWMass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfpbEDWMass.Click
@@ -671,20 +671,20 @@ Partial Public Class swffMain
     End Sub
 
     Private Sub swfpbEDWZoomFit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfpbEDWZoomFit.Click
-        swfEDrawingView.ViewOrientation = CType(7, EModelView.EMVViewOrientation)
+        swfEDrawingView.ViewOrientation = EModelView.EMVViewOrientation.eMVOrientationZoomToFit
     End Sub
 
     Private Sub swfpbEDWSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfpbEDWSelect.Click
-        swfEDrawingView.ViewOperator = CType(0, EModelView.EMVOperators)
+        swfEDrawingView.ViewOperator = EModelView.EMVOperators.eMVOperatorSelect
     End Sub
 
     Private Sub swfpbEDWAnimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfpbEDWAnimate.Click
-        swfEDrawingView.Animate(CType(4, EModelView.EMVAnimateAction))
+        swfEDrawingView.Animate(EModelView.EMVAnimateAction.eMVContinuous)
     End Sub
 
     Private Sub swfpbEDWStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfpbEDWStop.Click
-        swfEDrawingView.Animate(CType(2, EModelView.EMVAnimateAction))
-        swfEDrawingView.ViewOrientation = CType(8, EModelView.EMVViewOrientation)
+        swfEDrawingView.Animate(EModelView.EMVAnimateAction.eMVStop)
+        swfEDrawingView.ViewOrientation = EModelView.EMVViewOrientation.eMVOrientationHome
     End Sub
 
     Private Sub swfcbListEDrawing_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfcbListEDrawing.SelectedIndexChanged
