@@ -439,7 +439,6 @@ Module mdlProgramme
         Dim oSwDoc As SwDMDocument8 = Nothing
         Dim docType As SwDmDocumentType = GetDocumentTypeByName(stPath)
         Dim status As SwDmDocumentOpenError = SwDmDocumentOpenError.swDmDocumentOpenErrorFail
-        Dim oPreview As Image
         Dim ostdPicture As stdole.StdPicture = Nothing
         Dim inErreur As SwDmPreviewError
         If Not docType = SwDmDocumentType.swDmDocumentUnknown Then
@@ -460,8 +459,7 @@ Module mdlProgramme
             Case SwDmDocumentType.swDmDocumentDrawing
         End Select
         If inErreur = SwDmPreviewError.swDmPreviewNoError And Not ostdPicture Is Nothing Then
-            oPreview = ConvertStdPictureToImage(ostdPicture)
-            oPictureBox.Image = oPreview
+            oPictureBox.Image = ConvertStdPictureToImage(ostdPicture)
         Else : oPictureBox.Image = Nothing
         End If
         oSwDoc.CloseDoc()
@@ -471,12 +469,8 @@ Module mdlProgramme
     ''' StdPicture handle staying valid.
     ''' </summary>
     Private Function ConvertStdPictureToImage(ByVal oStdPicture As stdole.StdPicture) As Image
-        Dim oBitMap As Bitmap
-        Dim oImage As Image
         Dim hBitmap As IntPtr = New IntPtr(oStdPicture.Handle)
-        oBitMap = Image.FromHbitmap(hBitmap)
-        oImage = Image.FromHbitmap(hBitmap)
-        Return oImage
+        Return Image.FromHbitmap(hBitmap)
 
     End Function
     ''''''''Refresh ------------------------------------------------------------------------------

@@ -55,7 +55,7 @@ Partial Public Class swffMain
         Dim stFile As String = swfEDrawingView.FileName
 
         '~~> On retabli le curseur perso de RalreTia
-        CType(swfEDrawingView, System.Windows.Forms.AxHost).Cursor = System.Windows.Forms.Cursors.Arrow
+        swfEDrawingView.Cursor = System.Windows.Forms.Cursors.Arrow
 
         ' ToUpper makes the extension test case-insensitive. Only the eDrawings formats refill the
         ' drawing list, and any other extension leaves it as it was.

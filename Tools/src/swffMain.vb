@@ -16,7 +16,6 @@ Partial Public Class swffMain
 
     Private Sub swffMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Déclaration des variables
-        Dim strTextPath As String = swfcbAddress.Text
         Dim arrfArguments() As String = System.Environment.GetCommandLineArgs()
         Dim StreamFormsXML As IO.Stream
         Dim strArgv As String
@@ -291,14 +290,13 @@ Partial Public Class swffMain
         Dim strFiles As String
         Dim strAppName As String = Application.ProductName
         Dim strSection As String = "Variables"
-        Dim intTab, intNbr As Integer
+        Dim intNbr As Integer
         Dim intCount As Integer
 
         ' With no stored count, the default "1" reads File1, whose default "" fails File.Exists,
         ' so the list stays empty. A non-numeric stored value fails the implicit conversion and
         ' throws.
         intNbr = GetSetting(strAppName, strSection, "Number", "1")
-        intTab = 1
 
         ' At most 15 recent files are read back, even though SetRegister writes every item.
         If intNbr > 15 Then intNbr = 15
@@ -418,14 +416,14 @@ Partial Public Class swffMain
         ' The item whose text equals the translated msg45 stands for the document-level
         ' properties. Any other text is looked up as a configuration name.
         If swfcbListConfigurations.Text = Traduction("msg45") Then
-            bl1 = swDMDocument.AddCustomProperty(swfProperty.swftbName.Text, CType(SwType, SwDocumentMgr.SwDmCustomInfoType), swfProperty.swftbValue.Text)
+            bl1 = swDMDocument.AddCustomProperty(swfProperty.swftbName.Text, SwType, swfProperty.swftbValue.Text)
         Else
             swDMCustomMgr = swDMDocument.ConfigurationManager
             If swDMCustomMgr Is Nothing Then Exit Sub
             swDMConfig = CType(swDMCustomMgr.GetConfigurationByName(swfcbListConfigurations.Text), SwDocumentMgr.SwDMConfiguration5)
             If swDMConfig Is Nothing Then Exit Sub
 
-            bl1 = swDMConfig.AddCustomProperty(swfProperty.swftbName.Text, CType(SwType, SwDocumentMgr.SwDmCustomInfoType), swfProperty.swftbValue.Text)
+            bl1 = swDMConfig.AddCustomProperty(swfProperty.swftbName.Text, SwType, swfProperty.swftbValue.Text)
         End If
 
         swfProperty.Close()
@@ -734,7 +732,7 @@ Partial Public Class swffMain
 
     Private Sub swfcbListConfigurations_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swfcbListConfigurations.SelectedIndexChanged
 
-        Dim strFullPath As String = CStr(swfcbAddress.Text)
+        Dim strFullPath As String = swfcbAddress.Text
 
         ' Reloads the property list for the chosen configuration or for the document level.
         GetListProperties(swflvProperties, strFullPath, swfcbListConfigurations.Text)
