@@ -169,12 +169,12 @@ Module mdlProgramme
             Case SwDmDocumentType.swDmDocumentPart
                 If Not oConf Is Nothing Then
                     If oConf.GetConfigurationCount > 0 Then
-                        Dim inConfName As String = oConf.GetActiveConfigurationName
-                        Dim oConfig As SwDMConfiguration5 = oConf.GetConfigurationByName(inConfName)
+                        Dim stConfName As String = oConf.GetActiveConfigurationName
+                        Dim oConfig As SwDMConfiguration5 = oConf.GetConfigurationByName(stConfName)
                         Dim error1 As SwDmMassPropError
                         ' The mass properties come from the active configuration, not from the one
                         ' selected in the configuration list.
-                        Dim arrARrayProperties As Array = oConfig.GetMassProperties(error1)
+                        Dim arrMassProperties As Array = oConfig.GetMassProperties(error1)
                         oListView.Items.Add(Traduction("msg20")).SubItems.Add(oConfig.GetBodiesCount.ToString)
                         ' Volume, area and mass are listed only when no mass property error is
                         ' reported; the bodies count above is listed either way.
@@ -183,11 +183,11 @@ Module mdlProgramme
                             ' e.g. a volume of 0.002 gives "2 dm3" and an area of 0.15 gives "15
                             ' dm2"; index 5 is shown as kg without scaling.
                             oListView.Items.Add(Traduction("msg21")).SubItems.Add( _
-                            Format((arrARrayProperties(3)) * 1000.0, "# ##0.## dm3"))
+                            Format((arrMassProperties(3)) * 1000.0, "# ##0.## dm3"))
                             oListView.Items.Add(Traduction("msg22")).SubItems.Add( _
-                            Format((arrARrayProperties(4)) * 100.0, "# ##0.## dm2"))
+                            Format((arrMassProperties(4)) * 100.0, "# ##0.## dm2"))
                             oListView.Items.Add(Traduction("msg23")).SubItems.Add( _
-                            Format((arrARrayProperties(5)), "# ##0.## kg"))
+                            Format((arrMassProperties(5)), "# ##0.## kg"))
                         End If
                     End If
                 End If
@@ -197,19 +197,19 @@ Module mdlProgramme
             Case SwDmDocumentType.swDmDocumentAssembly
                 If Not oConf Is Nothing Then
                     If oConf.GetConfigurationCount > 0 Then
-                        Dim inConfName As String = oConf.GetActiveConfigurationName
-                        Dim oConfig As SwDMConfiguration5 = oConf.GetConfigurationByName(inConfName)
+                        Dim stConfName As String = oConf.GetActiveConfigurationName
+                        Dim oConfig As SwDMConfiguration5 = oConf.GetConfigurationByName(stConfName)
                         Dim error1 As SwDmMassPropError
-                        Dim arrARrayProperties As Array = oConfig.GetMassProperties(error1)
+                        Dim arrMassProperties As Array = oConfig.GetMassProperties(error1)
                         If error1 = SwDmMassPropError.swDmMassPropErrorNone Then
                             ' Same conversion as for parts: index 3 times 1000 in dm3, index 4
                             ' times 100 in dm2, index 5 in kg.
                             oListView.Items.Add(Traduction("msg24")).SubItems.Add( _
-                            Format((arrARrayProperties(3)) * 1000.0, "# ##0.## dm3"))
+                            Format((arrMassProperties(3)) * 1000.0, "# ##0.## dm3"))
                             oListView.Items.Add(Traduction("msg25")).SubItems.Add( _
-                            Format((arrARrayProperties(4)) * 100.0, "# ##0.## dm2"))
+                            Format((arrMassProperties(4)) * 100.0, "# ##0.## dm2"))
                             oListView.Items.Add(Traduction("msg26")).SubItems.Add( _
-                            Format((arrARrayProperties(5)), "# ##0.## kg"))
+                            Format((arrMassProperties(5)), "# ##0.## kg"))
                         End If
                     End If
 

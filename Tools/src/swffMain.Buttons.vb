@@ -66,10 +66,10 @@ Partial Public Class swffMain
 
     End Sub
 
-    Private Sub swfcbAdress_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles swfcbAddress.KeyDown
+    Private Sub swfcbAddress_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles swfcbAddress.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter loads the typed path first, then records it in the address history.
-            swfcbAdress_SelectedIndexChanged(Nothing, Nothing)
+            swfcbAddress_SelectedIndexChanged(Nothing, Nothing)
             AddFileToList(swfcbAddress, swfcbAddress.Text)
         End If
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class swffMain
 
     End Sub
 
-    Private Sub swfpbMinimizee_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub swfpbMinimize_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
 
@@ -632,7 +632,7 @@ Partial Public Class swffMain
         ' A file is loaded only if the name from the dialog exists on disk.
         If File.Exists(stFile) Then
             AddFileToList(swfcbAddress, stFile)
-            swfcbAdress_SelectedIndexChanged(Nothing, Nothing)
+            swfcbAddress_SelectedIndexChanged(Nothing, Nothing)
         End If
 
     End Sub
@@ -644,11 +644,11 @@ Partial Public Class swffMain
 
         ' A step of -1 asks for the file before the current one. Nothing changes unless the
         ' returned name exists.
-        stFileName = GetNextFile(swfcbAddress.Text, -1, inMaxFiles, inCurrentPosInTheList)
+        stFileName = GetNextFile(swfcbAddress.Text, -1, inCurrentPosInTheList, inMaxFiles)
 
         If File.Exists(stFileName) Then
             AddFileToList(swfcbAddress, stFileName)
-            swfcbAdress_SelectedIndexChanged(Nothing, Nothing)
+            swfcbAddress_SelectedIndexChanged(Nothing, Nothing)
         End If
 
     End Sub
@@ -660,11 +660,11 @@ Partial Public Class swffMain
 
         ' A step of 1 asks for the file after the current one. Nothing changes unless the returned
         ' name exists.
-        stFileName = GetNextFile(swfcbAddress.Text, 1, inMaxFiles, inCurrentPosInTheList)
+        stFileName = GetNextFile(swfcbAddress.Text, 1, inCurrentPosInTheList, inMaxFiles)
 
         If File.Exists(stFileName) Then
             AddFileToList(swfcbAddress, stFileName)
-            swfcbAdress_SelectedIndexChanged(Nothing, Nothing)
+            swfcbAddress_SelectedIndexChanged(Nothing, Nothing)
         End If
 
     End Sub

@@ -173,7 +173,7 @@ Partial Public Class swffMain
         End If
     End Sub
 
-    Private Sub swfcbAdress_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfcbAddress.SelectedIndexChanged
+    Private Sub swfcbAddress_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfcbAddress.SelectedIndexChanged
         'Déclaration des variables
         Dim intWhereInFile, intLengthFile As Integer
         Dim strTextPath, strExtension As String
@@ -252,7 +252,7 @@ Partial Public Class swffMain
 
     End Sub
 
-    Private Sub swfcbAdress_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles swfcbAddress.DragDrop
+    Private Sub swfcbAddress_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles swfcbAddress.DragDrop
         ' FileDrop data is an array of full paths. Each one is passed on without an existence
         ' check here.
         For Each item As String In e.Data.GetData(DataFormats.FileDrop, True)
@@ -260,7 +260,7 @@ Partial Public Class swffMain
         Next
     End Sub
 
-    Private Sub swfcbAdress_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles swfcbAddress.DragEnter
+    Private Sub swfcbAddress_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles swfcbAddress.DragEnter
         ' Without the Copy effect the drop is refused. Other data keeps the default effect, so
         ' nothing is dropped.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
@@ -302,7 +302,7 @@ Partial Public Class swffMain
         If intNbr > 15 Then intNbr = 15
 
         ' This must be set before the items are added and cleared right after. See the guard at
-        ' the top of swfcbAdress_SelectedIndexChanged.
+        ' the top of swfcbAddress_SelectedIndexChanged.
         swfcbAddress.Tag = "Wait"
 
         For intCount = 1 To intNbr
@@ -373,8 +373,8 @@ Partial Public Class swffMain
 
     Private Sub swfbPropertyAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfbPropertyAdd.Click
         'Déclaration des variables
-        Dim SwType As SwDocumentMgr.SwDmCustomInfoType, bl1 As Boolean
-        Dim strTextPath As String = swfcbAddress.Text, strTop As Boolean
+        Dim SwType As SwDocumentMgr.SwDmCustomInfoType, blReturn As Boolean
+        Dim strTextPath As String = swfcbAddress.Text, blTop As Boolean
         Dim swfProperty As swffProperty
         Dim swDMDocument As SwDocumentMgr.SwDMDocument8
         Dim swDMConfig As SwDocumentMgr.SwDMConfiguration5
@@ -382,7 +382,7 @@ Partial Public Class swffMain
 
         If Not File.Exists(strTextPath) Then Exit Sub
 
-        strTop = TopMost
+        blTop = TopMost
         swfProperty = New swffProperty
 
         ' A top-most main form would cover the modal dialog, so TopMost is dropped while the
@@ -393,7 +393,7 @@ Partial Public Class swffMain
 
         swfProperty.ShowDialog()
 
-        TopMost = strTop
+        TopMost = blTop
 
         ' An empty name is treated as a cancelled dialog, and nothing is written.
         If swfProperty.swftbName.Text = "" Then Exit Sub
@@ -416,14 +416,14 @@ Partial Public Class swffMain
         ' The item whose text equals the translated msg45 stands for the document-level
         ' properties. Any other text is looked up as a configuration name.
         If swfcbListConfigurations.Text = Traduction("msg45") Then
-            bl1 = swDMDocument.AddCustomProperty(swfProperty.swftbName.Text, SwType, swfProperty.swftbValue.Text)
+            blReturn = swDMDocument.AddCustomProperty(swfProperty.swftbName.Text, SwType, swfProperty.swftbValue.Text)
         Else
             swDMCustomMgr = swDMDocument.ConfigurationManager
             If swDMCustomMgr Is Nothing Then Exit Sub
             swDMConfig = CType(swDMCustomMgr.GetConfigurationByName(swfcbListConfigurations.Text), SwDocumentMgr.SwDMConfiguration5)
             If swDMConfig Is Nothing Then Exit Sub
 
-            bl1 = swDMConfig.AddCustomProperty(swfProperty.swftbName.Text, SwType, swfProperty.swftbValue.Text)
+            blReturn = swDMConfig.AddCustomProperty(swfProperty.swftbName.Text, SwType, swfProperty.swftbValue.Text)
         End If
 
         swfProperty.Close()
@@ -528,7 +528,7 @@ Partial Public Class swffMain
 
     Private Sub swfbPropertyModify_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles swfbPropertyModify.Click
         'Déclaration des variables
-        Dim bl1 As Boolean
+        Dim blTop As Boolean
         Dim strTextPath As String = swfcbAddress.Text
         Dim strPropertyName, strPropertyTypeName, strPropertyValueOut As String
         Dim swfProperty As swffProperty
@@ -538,7 +538,7 @@ Partial Public Class swffMain
         If Not File.Exists(strTextPath) Then Exit Sub
         If swflvProperties.SelectedItems.Count = 0 Then Exit Sub
 
-        bl1 = TopMost
+        blTop = TopMost
         swfProperty = New swffProperty
         TopMost = False
 
@@ -556,7 +556,7 @@ Partial Public Class swffMain
         swfProperty.swfcbType.Enabled = False
         swfProperty.ShowDialog()
 
-        TopMost = bl1
+        TopMost = blTop
 
         If swfProperty.swftbName.Text = "" Then Exit Sub
 
