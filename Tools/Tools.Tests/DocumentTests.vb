@@ -1,4 +1,4 @@
-''' <summary>Jobs 2 to 5: open, browse, preview and the eDrawings tab.</summary>
+''' <summary>Open, browse, preview and the eDrawings tab.</summary>
 Public Class DocumentTests
     Private Shared Function ViewableFiles(ByVal stFolder As String) As String()
         Return Directory.GetFiles(stFolder).Where(AddressOf isValideFile).ToArray()

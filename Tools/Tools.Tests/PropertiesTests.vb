@@ -1,4 +1,4 @@
-''' <summary>Job 6: the properties tab.</summary>
+''' <summary>The properties tab.</summary>
 Public Class PropertiesTests
     Private Shared Function SavedRows(ByVal stPath As String, ByVal stConfiguration As String) As String()
         Dim oList As New ListView

@@ -1,4 +1,4 @@
-''' <summary>Jobs 7 and 8: the references and document info tabs.</summary>
+''' <summary>The references and document info tabs.</summary>
 Public Class ReferencesTests
     <Fact>
     Public Sub ExternalReferencesShowTheirStateAndOpenOnDoubleClick()

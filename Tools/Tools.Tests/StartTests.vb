@@ -1,6 +1,6 @@
 Imports System.Xml
 
-''' <summary>Jobs 1 and 11: start, translation, window state, close.</summary>
+''' <summary>Start, translation, window state, close.</summary>
 Public Class StartTests
     <Fact>
     Public Sub TraductionReadsTheTextsEvenBeforeAnyFormAndByLanguage()

@@ -1,4 +1,4 @@
-''' <summary>Jobs 9 and 10: the links and the window's own title bar.</summary>
+''' <summary>The links and the window's own title bar.</summary>
 Public Class WindowTests
     <Fact>
     Public Sub LogosStartTheBrowserWithTheirAddressByLanguageAndSwapImagesOnHover()
