@@ -84,11 +84,11 @@ Module mdlProgramme
         ' The msg45 entry selects the document-level custom properties instead of those of a
         ' configuration.
         If stConfiguration = Traduction("msg45") Then
-            oSwDoc.GetAllCustomPropertyNamesAndValues(astNames, astValues, avarTypes, avarResolved)
+            oSwDoc.GetAllCustomPropertyNamesAndValues(astNames, avarTypes, astValues, avarResolved)
         Else
             If Not oConf Is Nothing And stConfiguration <> "" Then
                 oConfig = oConf.GetConfigurationByName(stConfiguration)
-                oConfig.GetAllCustomPropertyNamesAndValues(astNames, astValues, avarTypes, avarResolved)
+                oConfig.GetAllCustomPropertyNamesAndValues(astNames, avarTypes, astValues, avarResolved)
             End If
         End If
         If Not astNames Is Nothing Then

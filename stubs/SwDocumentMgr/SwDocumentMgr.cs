@@ -323,13 +323,13 @@ namespace SwDocumentMgr
 
         private static string ValueOf(XElement property) { return (string)property.Attribute("Value") ?? ""; }
 
-        public void GetAllCustomPropertyNamesAndValues(out object names, out object values, out object types, out object resolved)
+        public void GetAllCustomPropertyNamesAndValues(out object names, out object types, out object linkedTo, out object values)
         {
             XElement[] properties = owner.Elements("Property").ToArray();
             names = properties.Select(p => (string)p.Attribute("Name") ?? "").ToArray();
-            values = properties.Select(ValueOf).ToArray();
             types = properties.Select(TypeOf).ToArray();
-            resolved = properties.Select(ValueOf).ToArray();
+            linkedTo = properties.Select(ValueOf).ToArray();
+            values = properties.Select(ValueOf).ToArray();
         }
 
         public string GetCustomProperty(string name, out SwDmCustomInfoType type)
